@@ -16,14 +16,14 @@ Public Class Frm_Login
 
 
 
-    Private Link_Registe As String
+    Private Link_Registe As String = "http://www.vendor.example/register.php?promote="
     Private m_ptDragStart As Point
     Private MacCode As String
     Dim platForm As Integer
     Dim openWeb As Boolean
     Public ticket As String
     Public StrRandom As String
-    Private Wechat As Thread
+    Private Wechat As Thread = New Thread(AddressOf WechatSub)
 
 
     Public Structure COPYDATASTRUCT
@@ -293,7 +293,7 @@ pp:
                     Login(Command().ToString, , False)
                 End If
             Else
-
+                StrRandom = getStrRandom(8)
                 If IO.File.Exists(Application.StartupPath & "\ini.dat") Then
                     Dim strtext = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\ini.dat")
                     Dim iniinfo = Split(strtext, "|")
@@ -430,7 +430,7 @@ pp:
         Me.Lnk_State.Visible = Not Me.Lnk_State.Visible
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.m_ptDragStart.X = e.X
             Me.m_ptDragStart.Y = e.Y
@@ -440,7 +440,7 @@ pp:
 
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim formLocation As Point = Me.Location
             Dim dx As Integer = e.X - Me.m_ptDragStart.X

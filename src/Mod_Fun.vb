@@ -525,4 +525,31 @@ errlabel:
     End Function
     '自动提取正文================================================
 
+    '按表头重建列表，再把查询结果逐行加入，首列为序号
+    Public Sub loadrows(ByVal list As ListView, ByVal sql As String, ByVal ParamArray headers() As String)
+        With list
+            .Clear()
+            .View = View.Details
+            .FullRowSelect = True
+            .Columns.Add("编号", 60)
+            For Each header As String In headers
+                .Columns.Add(header, IIf(header = "分类页网址", 350, 120))
+            Next
+        End With
+        Dim DBConnection As New System.Data.SQLite.SQLiteConnection("Data Source=" & Application.StartupPath & "\task.db")
+        DBConnection.Open()
+        Dim DBReader As System.Data.SQLite.SQLiteDataReader = New System.Data.SQLite.SQLiteCommand(sql, DBConnection).ExecuteReader
+        Dim count As Long = 0
+        Do While DBReader.Read
+            Dim cols(DBReader.FieldCount - 1) As String
+            For i As Integer = 0 To DBReader.FieldCount - 1
+                cols(i) = DBReader.Item(i)
+            Next
+            list.Items.Add(count).SubItems.AddRange(cols)
+            count = count + 1
+        Loop
+        DBReader.Close()
+        DBConnection.Close()
+    End Sub
+
 End Module
