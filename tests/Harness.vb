@@ -92,6 +92,7 @@ Public Module Harness
                           failure = ex
                       End Try
                   End Sub)
+        If whenShown IsNot Nothing Then failure = New Exception("no window was shown")
         whenShown = Nothing
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub

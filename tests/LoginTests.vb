@@ -19,6 +19,7 @@ Public Class LoginTests
         IO.File.Delete(ini)
         ShowLogin(Sub(login)
                       Assert.Equal("智能文章采集系统-登录", login.Lab_Caption.Text)
+                      Assert.Matches("^[1-8]{8}$", login.StrRandom)
                       Assert.True(login.Pnl_WeChat.Visible)
                       Raise(login.Pic_ChangeWc, "OnClick")
                       Assert.True(login.Pnl_Account.Visible)
