@@ -1,12 +1,12 @@
 Public Class LoginTests
     Private ReadOnly ini As String = IO.Path.Combine(Application.StartupPath, "ini.dat")
 
-    ''' <summary>Shows a new login dialog as Frm_Main does, without the 30 s check, and acts on it while it is up.</summary>
-    Private Sub ShowLogin(ByVal whileShown As Action(Of Frm_Login))
+    ''' <summary>Shows a new login dialog as Frm_Main does, by default without the 30 s check, and acts on it while it is up.</summary>
+    Private Sub ShowLogin(ByVal whileShown As Action(Of Frm_Login), Optional ByVal check As Boolean = False)
         Dim login As Frm_Login = Nothing
         OnUI(Sub()
                  login = New Frm_Login()
-                 login.Show("智能文章采集系统", "1", IsNeedCheck:=False)
+                 login.Show("智能文章采集系统", "1", check)
              End Sub,
              Sub()
                  whileShown(login)
@@ -94,8 +94,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub CheckThread_asks_the_vendor_every_30_seconds_once_a_name_is_set()
-        ShowLogin(Sub(login) UserInfo.UserName = "carol")
-        OnUI(Sub() 智能文章采集系统.My.Forms.Frm_Login.Show("智能文章采集系统", "1"), Sub() 智能文章采集系统.My.Forms.Frm_Login.Close())
+        ShowLogin(Sub(login) UserInfo.UserName = "carol", check:=True)
         Dim asked = "GET http://www.softvendor.example/softlogin.php?Version=%E6%99%BA%E8%83%BD%E6%96%87%E7%AB%A0%E9%87%87%E9%9B%86%E7%B3%BB%E7%BB%9F&UserName=carol&"
         For wait = 1 To 35
             If VendorLog.ToString().Contains(asked) Then Exit For
