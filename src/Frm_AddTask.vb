@@ -189,7 +189,7 @@ errr:
         Dim f As String
         v = url.Text
         t = Mid(v, 1, url.SelectionStart)
-        f = Mid(v, url.SelectionStart + 1, Len(url.Text) - url.SelectionLength)
+        f = Mid(v, url.SelectionStart + url.SelectionLength + 1, Len(url.Text) - url.SelectionLength)
         v = t & "[变化值]" & f
         url.Text = v
     End Sub
@@ -218,10 +218,11 @@ errr:
         ' name that already exists is never extended from here.
         If TextBox1.Text = "" Then
             MsgBox("请先填写任务名称", MsgBoxStyle.OkOnly, "提示")
-        ElseIf TextBox2.Text = "" Or TextBox3.Text = "" Or url.Text = "" Then
+        ElseIf Not IsNumeric(TextBox2.Text) Or Not IsNumeric(TextBox3.Text) Or url.Text = "" Then
             MsgBox("请填写开始和结束页数", MsgBoxStyle.OkOnly, "提示")
         ElseIf iscunzai(TextBox1.Text) = True Then
             MsgBox("已存在相同任务名，请更改当前名称", MsgBoxStyle.OkOnly, "提示")
+            DBConnection.Close()
             Exit Sub
         Else
 
@@ -262,15 +263,16 @@ errr:
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.Filter = "URL网址|*.TXT"
             If Not OpenFileDialog1.ShowDialog(Me) = DialogResult.OK Then
+                DBConnection.Close()
                 Exit Sub
             End If
-            ' Lines are split on CRLF only. A file with LF line endings becomes one entry, and a
-            ' trailing newline adds an empty URL row.
-            text = Split(My.Computer.FileSystem.ReadAllText(OpenFileDialog1.FileName, System.Text.Encoding.Default), vbNewLine)
+            ' Lines end in CRLF or LF; empty lines, such as a trailing newline, add no URL row.
+            text = My.Computer.FileSystem.ReadAllText(OpenFileDialog1.FileName, System.Text.Encoding.Default).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             ' Unlike Button4, the duplicate-name check runs after the file has been chosen and
             ' read.
             If iscunzai(TextBox1.Text) = True Then
                 MsgBox("已存在相同任务名，请更改当前名称", MsgBoxStyle.OkOnly, "提示")
+                DBConnection.Close()
                 Exit Sub
             Else
 
@@ -326,6 +328,7 @@ errr:
             MsgBox("请先填写任务名称或网址", MsgBoxStyle.OkOnly, "提示")
         ElseIf iscunzai(TextBox1.Text) = True Then
             MsgBox("已存在相同任务名，请更改当前名称", MsgBoxStyle.OkOnly, "提示")
+            DBConnection.Close()
             Exit Sub
         Else
             DBCommand.CommandText = "insert into lanmu(lanmu,caijinum,bm,url,ks,zj,js,gl,xhi,fs,start,endc,titlegl,contentgl,img,zfgl) values ('" & Replace(TextBox1.Text, "'", "''") & "','0','" & ComboBox1.Text & "','" & Replace(url.Text, "'", "''") & "','','','','','','','" & Replace(TextBox2.Text, "'", "''") & "','" & Replace(TextBox3.Text, "'", "''") & "','','','','');"
@@ -446,8 +449,8 @@ errr:
         DBConnection.Open()
 
         DBCommand = New SQLiteCommand(DBConnection)
-        ' This deletes every row in liebiao, for all tasks, not only the rows of the current task.
-        DBCommand.CommandText = "delete from liebiao where 1=1"
+        DBCommand.CommandText = "delete from liebiao where lanmu=@lanmu"
+        DBCommand.Parameters.AddWithValue("@lanmu", TextBox1.Text)
         DBCommand.ExecuteNonQuery()
         DBConnection.Close()
         DBConnection = Nothing

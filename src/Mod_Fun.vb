@@ -220,6 +220,7 @@ errlabel:
         gethtml = neicun
 errlabel:
         ' Any error raised above lands here and returns "".
+        If response IsNot Nothing Then response.Close()
         If (Err.Number <> 0) Then gethtml = ""
     End Function
 
@@ -445,14 +446,14 @@ errlabel:
 
         ReDim Comp(0)
 
-        ' Source must split into at least BlockLine lines, or this indexes past the end of Lines.
-        For i = 0 To BlockLine - 1
+        ' A source of fewer than BlockLine lines makes one window of all its lines.
+        For i = 0 To Math.Min(BlockLine - 1, UBound(Lines))
 
             Comp(0) += LenX(Lines(i))
 
         Next
 
-        For i = 1 To UBound(Lines) - BlockLine - 1
+        For i = 1 To UBound(Lines) - BlockLine + 1
 
             ReDim Preserve Comp(i)
 
@@ -470,9 +471,9 @@ errlabel:
 
         ' Keeps the longest-total run of consecutive non-zero windows as the body; a later run
         ' replaces it only if its total is strictly larger.
-        While i < UBound(Comp)
+        While i <= UBound(Comp)
 
-            While i < UBound(Comp) And Comp(i) = 0
+            While i <= UBound(Comp) AndAlso Comp(i) = 0
 
                 i += 1
 
@@ -484,7 +485,7 @@ errlabel:
 
             nowString = ""
 
-            While i < UBound(Comp) And Comp(i) <> 0
+            While i <= UBound(Comp) AndAlso Comp(i) <> 0
 
                 nowString = nowString & Lines(i) & lineEnd
 

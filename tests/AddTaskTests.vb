@@ -49,6 +49,11 @@ Public Class AddTaskTests
                  Raise(f.Button4, "OnClick")
                  f.TextBox1.Text = "新闻"
                  Raise(f.Button4, "OnClick")
+                 f.url.Text = "http://site/[变化值].html"
+                 f.TextBox2.Text = "一"
+                 f.TextBox3.Text = "3"
+                 Raise(f.Button4, "OnClick")
+                 Assert.Equal(0L, Db("select count(*) from lanmu"))
                  Raise(f.Button1, "OnClick")
                  AddPage("新闻", "http://site/1.html")
                  Dim again As New Frm_AddTask()
@@ -65,7 +70,7 @@ Public Class AddTaskTests
                  Assert.Equal(1L, Db("select count(*) from lanmu"))
                  Assert.Equal(1L, Db("select count(*) from liebiao"))
              End Sub)
-        Assert.Equal({"请先填写任务名称", "请填写开始和结束页数", "请先填写任务名称或网址", "已存在相同任务名，请更改当前名称", "已存在相同任务名，请更改当前名称", "请先配置完整再提交"}, Messages)
+        Assert.Equal({"请先填写任务名称", "请填写开始和结束页数", "请填写开始和结束页数", "请先填写任务名称或网址", "已存在相同任务名，请更改当前名称", "已存在相同任务名，请更改当前名称", "请先配置完整再提交"}, Messages)
     End Sub
 
     <Fact>
@@ -74,6 +79,10 @@ Public Class AddTaskTests
                  Dim f = OpenTask()
                  f.url.Text = "http://site/list_.html"
                  f.url.SelectionStart = 17
+                 Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+                 Assert.Equal("http://site/list_[变化值].html", f.url.Text)
+                 f.url.Text = "http://site/list_1.html"
+                 f.url.Select(17, 1)
                  Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
                  Assert.Equal("http://site/list_[变化值].html", f.url.Text)
              End Sub)
@@ -152,13 +161,13 @@ Public Class AddTaskTests
     End Sub
 
     <Fact>
-    Public Sub Button6_deletes_every_page()
+    Public Sub Button6_deletes_every_page_of_this_task()
         OnUI(Sub()
                  Dim f = AddPage("单页", "http://site/one.html")
                  Db("insert into liebiao(lburl,lanmu,ndate,status) values ('http://other/x.html','其他','','尚未提取')")
                  Raise(f.Button6, "OnClick")
                  Assert.Empty(Pages(f))
-                 Assert.Equal(0L, Db("select count(*) from liebiao"))
+                 Assert.Equal("其他", Db("select group_concat(lanmu) from liebiao"))
              End Sub)
     End Sub
 

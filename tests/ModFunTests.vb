@@ -73,6 +73,7 @@ Public Class ModFunTests
         Dim page = String.Join(vbLf, lines)
         Assert.Equal("<p>正文第一行比较长的内容<p>正文第二行<img src=""a.png""><p>正文第三行", Mod_Fun.Extract(page, 0))
         Assert.Equal(vbCrLf & vbCrLf & "<p>正文第一行比较长的内容" & vbCrLf & "<p>正文第二行" & vbCrLf & "<p>正文第三行" & vbCrLf, Mod_Fun.Extract(page, 1, 3, False))
+        Assert.Equal("<p>一行的页面", Mod_Fun.Extract("<html><p>一行的页面</p></html>", 0))
         Assert.Equal(3, Mod_Fun.LenX("a b c"))
     End Sub
 
