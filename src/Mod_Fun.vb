@@ -42,7 +42,7 @@ Module Mod_Fun
     Public Function IsUTF8(ByVal Bytes) As Boolean
         Dim lngLenBytes As Long
         Dim lngIndexBytes As Long
-        Dim lngPositionBytes As Long
+        Dim lngAsciiBytes As Long
         lngLenBytes = UBound(Bytes) + 1
         ' Fewer than three bytes always counts as not UTF-8, including an empty array.
         If lngLenBytes < 3 Then
@@ -58,7 +58,7 @@ Module Mod_Fun
         Do While (lngIndexBytes <= lngLenBytes - 1)
             If Bytes(lngIndexBytes) < &H80 Then
                 lngIndexBytes = lngIndexBytes + 1
-                lngPositionBytes = lngPositionBytes + 1
+                lngAsciiBytes = lngAsciiBytes + 1
             ElseIf lngIndexBytes + 1 < lngLenBytes AndAlso ((Bytes(lngIndexBytes) And &HE0) = &HC0 And (Bytes(lngIndexBytes + 1) And &HC0) = &H80) Then
                 lngIndexBytes = lngIndexBytes + 2
             ElseIf lngIndexBytes + 2 < lngLenBytes Then
@@ -75,7 +75,7 @@ Module Mod_Fun
         Loop
         ' Input made only of bytes below &H80 ends here as False, so plain ASCII is reported as
         ' not UTF-8 and BytesToBstr decodes it as GB2312.
-        If (lngPositionBytes = lngLenBytes) Then
+        If (lngAsciiBytes = lngLenBytes) Then
             IsUTF8 = False
             Exit Function
         End If
@@ -84,7 +84,7 @@ Module Mod_Fun
     End Function
     '把渠道缓冲stream中的内容转换成字符串,这对于取得用GB2312编码的中文很有效
     Public Function BytesToBstr(ByVal Bytes)
-        Dim stmTemp, BytesStr
+        Dim stmTemp
         Dim deCode As String
         If IsUTF8(Bytes) = True Then
             deCode = "UTF-8"
@@ -102,10 +102,9 @@ Module Mod_Fun
             .Position = 0
             .Type = 2
             .Charset = deCode
-            BytesStr = .readtext
+            BytesToBstr = .readtext
             .Close()
         End With
-        BytesToBstr = BytesStr
     End Function
 
 
@@ -120,7 +119,6 @@ Module Mod_Fun
 
         Dim starttime
         Dim currenttime
-        Dim erqq As String
         starttime = Now()
         ' Waits at most about 5 seconds, then returns ""; DoEvents keeps the window responsive
         ' while waiting.
@@ -131,28 +129,26 @@ Module Mod_Fun
             End If
             Application.DoEvents()
         End While
-        erqq = BytesToBstr(xmlHTTP.responseBody)
-
-        gethtml2 = erqq
+        gethtml2 = BytesToBstr(xmlHTTP.responseBody)
 
 errlabel:
         If (Err.Number <> 0) Then gethtml2 = ""
     End Function
 
     '判断正则匹配，返回匹配数据
-    Public Function RegExpTest(ByVal str1, ByVal str2, ByVal str3)
+    Public Function RegExpTest(ByVal pattern, ByVal input, ByVal group)
         Dim str0 As String = ""
-        Dim reg As New Regex(str1)
-        For Each m As Match In reg.Matches(str2)
-            ' str3 picks the group; each match is followed by a newline, so no matches give "".
-            str0 &= m.Groups.Item(str3).Value & vbNewLine
+        Dim reg As New Regex(pattern)
+        For Each m As Match In reg.Matches(input)
+            ' group picks the group; each match is followed by a newline, so no matches give "".
+            str0 &= m.Groups.Item(group).Value & vbNewLine
         Next
         RegExpTest = str0
     End Function
 
     '得到实际访问的地址
     Public Function getnewurl(ByVal oldurl, ByVal newurl)
-        Dim img_newurl As String = ""
+        Dim fullurl As String = ""
         If newurl = "#" Then
             getnewurl = oldurl
         Else
@@ -166,7 +162,7 @@ errlabel:
                     uoldurl = Split(oldurl, "/")
                 End If
                 If Left(newurl, 1) = "/" Then
-                    img_newurl = getdomain(oldurl) & newurl
+                    fullurl = getdomain(oldurl) & newurl
                 ElseIf Left(newurl, 3) = "../" Then
                     Dim unewurl() As String = Split(newurl, "../")
                     Dim uoldurlcomp, i
@@ -176,18 +172,18 @@ errlabel:
                         uoldurlcomp = uoldurl.Count - unewurl.Count - 1
                     End If
                     For i = 0 To uoldurlcomp Step 1
-                        img_newurl += uoldurl(i) & "/"
+                        fullurl += uoldurl(i) & "/"
                     Next
-                    img_newurl += unewurl(UBound(unewurl))
+                    fullurl += unewurl(UBound(unewurl))
                 ElseIf Left(newurl, 2) = "./" Then
-                    img_newurl = Left(oldurl, oldurl.ToString.Length - uoldurl(UBound(uoldurl)).Length) & Replace(newurl, "./", "")
+                    fullurl = Left(oldurl, oldurl.ToString.Length - uoldurl(UBound(uoldurl)).Length) & Replace(newurl, "./", "")
                 Else
-                    img_newurl = Left(oldurl, oldurl.ToString.Length - uoldurl(UBound(uoldurl)).Length) & newurl
+                    fullurl = Left(oldurl, oldurl.ToString.Length - uoldurl(UBound(uoldurl)).Length) & newurl
                 End If
             Else
-                img_newurl = newurl
+                fullurl = newurl
             End If
-            getnewurl = img_newurl
+            getnewurl = fullurl
         End If
 
     End Function
@@ -250,7 +246,6 @@ errlabel:
 
         Dim starttime
         Dim currenttime
-        Dim erqq As String
         starttime = Now()
         While xmlHTTP.ReadyState <> 4
             currenttime = Now()
@@ -259,9 +254,7 @@ errlabel:
             End If
             Application.DoEvents()
         End While
-        erqq = BytesToBstr(xmlHTTP.responseBody)
-
-        gethtml3 = erqq
+        gethtml3 = BytesToBstr(xmlHTTP.responseBody)
 
 errlabel:
         If (Err.Number <> 0) Then gethtml3 = ""
@@ -271,15 +264,15 @@ errlabel:
         ' Any failing step is skipped, so a failed post can return an empty or partial result
         ' instead of raising.
         On Error Resume Next
-        Dim strwebdata, url_utf8 As String
+        Dim strwebdata, urlstr As String
         Dim postData As String = data
         ' The body is sent as ASCII, so data must already be URL-encoded; other characters do not
         ' survive.
         Dim byteArray As Byte() = Encoding.ASCII.GetBytes(postData)
-        url_utf8 = CStr(url)
+        urlstr = CStr(url)
 
         Dim objweb As System.Net.HttpWebRequest
-        objweb = System.Net.WebRequest.Create(New System.Uri(url_utf8))
+        objweb = System.Net.WebRequest.Create(New System.Uri(urlstr))
         objweb.Referer = refer
         objweb.Timeout = 300000
         objweb.UserAgent = "Mozilla/5.0 (compatible; MSIE 9.0; Windows NT 6.1; WOW64; Trident/5.0)"
@@ -511,18 +504,18 @@ errlabel:
     End Function
 
     Public Function LenX(ByVal s_str As String) As Integer
-        Dim int_val As Integer
+        Dim wide As Integer
         s_str = Replace(s_str, " ", "")
-        Dim s_str_len As Integer
-        Dim i As Integer = Len(s_str)
-        For s_str_len = 1 To i
+        Dim i As Integer
+        Dim length As Integer = Len(s_str)
+        For i = 1 To length
             ' Characters with a negative Asc code, such as double-byte characters under a Chinese
             ' ANSI code page, count twice, so they weigh more than Latin letters.
-            If Asc(Mid(s_str, s_str_len, 1)) < 0 Then
-                int_val = int_val + 1
+            If Asc(Mid(s_str, i, 1)) < 0 Then
+                wide = wide + 1
             End If
         Next
-        LenX = i + int_val
+        LenX = length + wide
     End Function
     '自动提取正文================================================
 
