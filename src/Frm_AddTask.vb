@@ -145,7 +145,7 @@ Public Class Frm_AddTask
         End If
     End Sub
 
-    Private Sub Form4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_AddTask_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' No task name exists yet, so only the headers are set up here.
         loadlist()
         ' Adds CS_DROPSHADOW to the window class style so the borderless form gets a shadow. A
@@ -185,12 +185,12 @@ errr:
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Dim v As String
-        Dim t As String
-        Dim f As String
+        Dim before As String
+        Dim after As String
         v = url.Text
-        t = Mid(v, 1, url.SelectionStart)
-        f = Mid(v, url.SelectionStart + url.SelectionLength + 1, Len(url.Text) - url.SelectionLength)
-        v = t & "[变化值]" & f
+        before = Mid(v, 1, url.SelectionStart)
+        after = Mid(v, url.SelectionStart + url.SelectionLength + 1, Len(url.Text) - url.SelectionLength)
+        v = before & "[变化值]" & after
         url.Text = v
     End Sub
 
@@ -364,7 +364,7 @@ errr:
         Dim DBConnection As System.Data.SQLite.SQLiteConnection
         Dim DBCommand As System.Data.SQLite.SQLiteCommand
         Dim DBReader As System.Data.SQLite.SQLiteDataReader
-        Dim test As ListViewItem
+        Dim item As ListViewItem
         Dim count As Long
 
 
@@ -378,8 +378,8 @@ errr:
         DBReader = DBCommand.ExecuteReader
         count = 0
         Do While DBReader.Read
-            test = ListView1.Items.Add(count)
-            test.SubItems.AddRange(New String() {
+            item = ListView1.Items.Add(count)
+            item.SubItems.AddRange(New String() {
             DBReader.Item(0),
             DBReader.Item(1),
             DBReader.Item(2),
@@ -459,22 +459,22 @@ errr:
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         On Error GoTo errr
-        Dim ef As String
+        Dim linklist As String
         Dim mthtml
-        Dim gs
+        Dim links
         Dim fenge
         Dim fengetemp
         Dim count As Integer
         Dim countt As Integer
         Dim shifenge
-        Dim shifengetemp
-        Dim duiyinr As String
-        Dim duiyinr2 As String
-        Dim duiyinr3 As String
-        ef = ""
-        duiyinr = ""
+        Dim link
+        Dim excluded As String
+        Dim included As String
+        Dim block As String
+        linklist = ""
+        excluded = ""
         ceshi.Text = ""
-        duiyinr3 = ""
+        block = ""
 
         '获取分类页的html代码
         mthtml = gethtml(urlcs.Text, System.Text.Encoding.GetEncoding(ComboBox1.Text))
@@ -489,7 +489,7 @@ errr:
                 ' Only the text after the last start marker in the piece is kept as the block.
                 shifenge = Split(fenge(count), Trim(ks.Text))
                 If InStr(shifenge(UBound(shifenge)), Trim(zj.Text)) Then
-                    duiyinr3 = shifenge(UBound(shifenge))
+                    block = shifenge(UBound(shifenge))
                     ' The index of the piece and the branch taken (1 or 2) are kept in xhi and fs;
                     ' Button8 saves both with the task.
                     xhi = count
@@ -497,18 +497,18 @@ errr:
                     Exit For
                 End If
             ElseIf InStr(fenge(count), Trim(zj.Text)) Then
-                duiyinr3 = fenge(count)
+                block = fenge(count)
                 xhi = count
                 fs = "2"
                 Exit For
             End If
         Next
         '将截取的块 获取所有的连接并且放到数组
-        ef = RegExpTest("(?is)<a[^>]*?href=(['""]?)(?<url>[^'""\s>]+)\1[^>]*>(?<text>(?:(?!</?a\b).)*)</a>", duiyinr3, "url")
-        gs = Split(ef, vbNewLine)
+        linklist = RegExpTest("(?is)<a[^>]*?href=(['""]?)(?<url>[^'""\s>]+)\1[^>]*>(?<text>(?:(?!</?a\b).)*)</a>", block, "url")
+        links = Split(linklist, vbNewLine)
         '输出正确的连接
-        For countt = 0 To UBound(gs) - 1
-            shifengetemp = gs(countt)
+        For countt = 0 To UBound(links) - 1
+            link = links(countt)
             '是否包含过滤网址
             If gl.Text <> "" Then
                 ' An empty line in gl, such as one left by a trailing newline, makes InStr return
@@ -516,14 +516,14 @@ errr:
                 If InStr(gl.Text, vbNewLine) Then
                     fengetemp = Split(gl.Text, vbNewLine)
                     For count = 0 To UBound(fengetemp)
-                        If InStr(shifengetemp, fengetemp(count)) Then
-                            duiyinr = "yes"
+                        If InStr(link, fengetemp(count)) Then
+                            excluded = "yes"
                             GoTo tiaoguo
                         End If
                     Next
                 Else
-                    If InStr(shifengetemp, gl.Text) Then
-                        duiyinr = "yes"
+                    If InStr(link, gl.Text) Then
+                        excluded = "yes"
                         GoTo tiaoguo
                     End If
                 End If
@@ -534,28 +534,28 @@ errr:
                 If InStr(baohan.Text, vbNewLine) Then
                     fengetemp = Split(baohan.Text, vbNewLine)
                     For count = 0 To UBound(fengetemp)
-                        If InStr(shifengetemp, fengetemp(count)) Then
-                            duiyinr2 = "yes"
+                        If InStr(link, fengetemp(count)) Then
+                            included = "yes"
                             Exit For
                         End If
                     Next
                 Else
-                    If InStr(shifengetemp, baohan.Text) Then
-                        duiyinr2 = "yes"
+                    If InStr(link, baohan.Text) Then
+                        included = "yes"
                     End If
                 End If
             Else
-                duiyinr2 = "yes"
+                included = "yes"
             End If
 tiaoguo:
             ' A link is written only if it matched no gl entry, matched a baohan entry (or baohan
-            ' is empty), and does not already appear in the output; duiyinr and duiyinr2 are
+            ' is empty), and does not already appear in the output; excluded and included are
             ' cleared after every link.
-            If duiyinr <> "yes" And duiyinr2 = "yes" And InStr(ceshi.Text, shifengetemp) = 0 Then
-                ceshi.Text = ceshi.Text & getnewurl(urlcs.Text, shifengetemp) & vbNewLine
+            If excluded <> "yes" And included = "yes" And InStr(ceshi.Text, link) = 0 Then
+                ceshi.Text = ceshi.Text & getnewurl(urlcs.Text, link) & vbNewLine
             End If
-            duiyinr = ""
-            duiyinr2 = ""
+            excluded = ""
+            included = ""
         Next
 
         Exit Sub
